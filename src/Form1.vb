@@ -72,7 +72,8 @@ Public Class Form1
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
-        Process1.StartInfo.FileName = wri
+        Process1.StartInfo.FileName = "cmd"
+        Process1.StartInfo.Arguments = "/c """ & wri & """"
         Process1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Process1.Start()
         Button1.Text = "Please Wait ..."
@@ -85,7 +86,7 @@ Public Class Form1
                     ' For example, a 7500-byte log against 15000 gives 50. A log longer than the
                     ' last one gives over 100, which the bar rejects, so the catch leaves it
                     ' unchanged.
-                    ProgressBar1.Value = Int(readlength(appdata) / initlength * 100)
+                    Invoke(Sub() ProgressBar1.Value = Int(readlength(appdata) / initlength * 100))
                 End If
             Catch ex As Exception
 
@@ -124,7 +125,7 @@ Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Try
-            System.Diagnostics.Process.Start("C:\ccache.txt")
+            System.Diagnostics.Process.Start("notepad", """C:\ccache.txt""")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")

@@ -122,7 +122,7 @@ Public Class Form2
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Control.CheckForIllegalCrossThreadCalls = False
         Try
-            System.Diagnostics.Process.Start(appdata)
+            System.Diagnostics.Process.Start("notepad", """" & appdata & """")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")
         End Try
@@ -131,7 +131,8 @@ Public Class Form2
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
 
-        Process1.StartInfo.FileName = wri
+        Process1.StartInfo.FileName = "cmd"
+        Process1.StartInfo.Arguments = "/c """ & wri & """"
         Process1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Process1.Start()
         Dim info As New IO.FileInfo("C:\wpterrlog.txt")
@@ -144,7 +145,7 @@ Public Class Form2
                     ' Progress is the log size scaled against 12296 bytes, so a 6148-byte log
                     ' shows 50. A longer log gives more than 100, which the bar rejects, and the
                     ' empty Catch keeps polling.
-                    ProgressBar1.Value = info.Length * 100 / 12296
+                    Invoke(Sub() ProgressBar1.Value = info.Length * 100 / 12296)
                 End If
             Catch ex As Exception
 

@@ -64,7 +64,7 @@ Public Class Form3
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Control.CheckForIllegalCrossThreadCalls = False
         Try
-            Process.Start("C:\conlog.txt")
+            Process.Start("notepad", """C:\conlog.txt""")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")
         End Try
@@ -74,7 +74,8 @@ Public Class Form3
     'Continuously update the progress bar based on the length of report
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
-        Process1.StartInfo.FileName = wri
+        Process1.StartInfo.FileName = "cmd"
+        Process1.StartInfo.Arguments = "/c """ & wri & """"
         Process1.Start()
         Do Until Process1.HasExited
             Try
@@ -82,7 +83,7 @@ Public Class Form3
                     ' Progress is the log's readlength value as a percentage of initlength, so
                     ' 7500 against 15000 shows 50. A result above 100 is out of the bar's range
                     ' and throws, and the catch keeps the last value.
-                    ProgressBar1.Value = Int(Form1.readlength(appdata) * 100 / initlength)
+                    Invoke(Sub() ProgressBar1.Value = Int(Form1.readlength(appdata) * 100 / initlength))
                 End If
             Catch ex As Exception
             End Try

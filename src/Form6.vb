@@ -46,7 +46,8 @@ Public Class Form6
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Form.CheckForIllegalCrossThreadCalls = False
-        Process2.StartInfo.FileName = wri2
+        Process2.StartInfo.FileName = "cmd"
+        Process2.StartInfo.Arguments = "/c """ & wri2 & """"
         Process2.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Process2.Start()
         Do Until Process2.HasExited = True
@@ -54,7 +55,7 @@ Public Class Form6
                 If System.IO.File.Exists(appdata) Then
                     ' A value outside the bar's 0 to 100 range throws, and the catch skips that
                     ' update.
-                    ProgressBar1.Value = Form1.readlength(appdata) / initlength
+                    Invoke(Sub() ProgressBar1.Value = Form1.readlength(appdata) / initlength)
                 End If
             Catch ex As Exception
 
@@ -133,7 +134,8 @@ Public Class Form6
         objWriter.WriteLine(comm5)
         objWriter.Close()
 
-        Process1.StartInfo.FileName = c
+        Process1.StartInfo.FileName = "cmd"
+        Process1.StartInfo.Arguments = "/c """ & c & """"
         Process1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
 
         Process1.Start()
@@ -200,7 +202,7 @@ Public Class Form6
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Form.CheckForIllegalCrossThreadCalls = False
         Try
-            Process.Start("C:\defragwptlog2.txt")
+            Process.Start("notepad", """C:\defragwptlog2.txt""")
         Catch exp As Exception
             Dim i As Exception = exp
             MsgBox(i.Message, MsgBoxStyle.Critical, "Error Occured")

@@ -36,6 +36,12 @@ Public MustInherit Class UiTest
         Loop
     End Sub
 
+    ''' <summary>Clicks a tool window's start button and pumps until the run ends and it is enabled again.</summary>
+    Protected Sub RunTool(ByVal start As Button)
+        start.PerformClick()
+        Pump(Function() start.Enabled)
+    End Sub
+
     Private Sub BoxTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles BoxTimer.Tick
         For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
             Boxes.Add(box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))

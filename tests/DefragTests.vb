@@ -1,0 +1,31 @@
+Imports System.IO
+Imports Xunit
+
+Public Class DefragTests
+    Inherits UiTest
+
+    <Fact>
+    Public Sub DefragmentShowsTheAnalysisThenDefragmentsOnOk()
+        Dim tool = Open(Of wpt.Form6)("Defragment Drives")
+        tool.ComboBox1.Text = "C:"
+        RunTool(tool.Button1)
+        Dim report = File.ReadAllLines("C:\defragwptlog1.txt")
+        Assert.Contains("Volume size", report(3))
+        Assert.EndsWith(report(3) & report(4) & report(5) & " . Do you want to continue with defragmentation?", Boxes(0))
+        Dim log = File.ReadAllText("C:\defragwptlog2.txt")
+        Assert.StartsWith("Windows Powertools 4.0 - Sam Taylor", log)
+        Assert.Contains("Pass 5: 100% complete", log)
+    End Sub
+
+    <Fact>
+    Public Sub DefragmentCancelLeavesTheWindowIdle()
+        Answer = "Cancel"
+        Dim tool = Open(Of wpt.Form6)("Defragment Drives")
+        tool.ComboBox1.Text = "C:"
+        RunTool(tool.Button1)
+        Assert.Single(Boxes)
+        Assert.Equal("Defragment", tool.Button1.Text)
+        Assert.False(tool.Button3.Enabled)
+        Assert.False(tool.BackgroundWorker1.IsBusy)
+    End Sub
+End Class

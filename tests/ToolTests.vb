@@ -1,0 +1,55 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>What every tool window shares: Stop, and the button that opens its log.</summary>
+Public Class ToolTests
+    Inherits UiTest
+
+    <Fact>
+    Public Sub StopEndsALongRunWithTheBarAtZeroAndNoMessage()
+        Dim check = Open(Of wpt.Form2)("DiskCheck")
+        check.TextBox1.Text = "C:"
+        StopRun(check.Button1, check.Button3, check.ProgressBar1, "C:\wpterrlog.txt", "Stage 1")
+        Dim conv = Open(Of wpt.Form3)("Convert to NTFS")
+        conv.ComboBox1.Text = "C:"
+        StopRun(conv.Button1, conv.Button3, conv.ProgressBar1, "C:\conlog.txt", "Determining")
+        Dim defr = Open(Of wpt.Form6)("Defragment Drives")
+        defr.ComboBox1.Text = "C:"
+        StopRun(defr.Button1, defr.Button3, defr.ProgressBar1, "C:\defragwptlog2.txt", "Pass 1")
+        Assert.DoesNotContain(Boxes, Function(b) b.StartsWith("Task Completed"))
+    End Sub
+
+    Private Sub StopRun(ByVal start As Button, ByVal [stop] As Button, ByVal bar As ProgressBar, ByVal log As String, ByVal shown As String)
+        File.Delete(log)
+        start.PerformClick()
+        Pump(Function() File.Exists(log) AndAlso File.ReadAllText(log).Contains(shown))
+        [stop].PerformClick()
+        Pump(Function() start.Enabled)
+        Assert.Equal(0, bar.Value)
+    End Sub
+
+    <Fact>
+    Public Sub ViewLogOpensEachToolsLogInNotepad()
+        Dim recorder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "recorder")).FullName
+        Dim asked = Path.Combine(recorder, "asked")
+        File.WriteAllText(Path.Combine(recorder, "notepad"), "#!/bin/sh" & vbLf & "printf '%s\n' ""$1"" >> """ & asked & """" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(recorder, "notepad") & """").WaitForExit()
+        Dim searched = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", recorder & ":" & searched)
+        Try
+            Dim buttons = {Open(Of wpt.Form1)("Cache2Trash").Button2, Open(Of wpt.Form2)("DiskCheck").Button2,
+                           Open(Of wpt.Form3)("Convert to NTFS").Button2, Open(Of wpt.Form6)("Defragment Drives").Button2}
+            For Each button In buttons
+                button.PerformClick()
+                Dim count = Array.IndexOf(buttons, button) + 1
+                Pump(Function() File.Exists(asked) AndAlso File.ReadAllLines(asked).Length = count)
+            Next
+            Assert.Equal({"C:\ccache.txt", "C:\wpterrlog.txt", "C:\conlog.txt", "C:\defragwptlog2.txt"}, File.ReadAllLines(asked))
+            Assert.Empty(Boxes)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searched)
+            File.Delete(asked)
+        End Try
+    End Sub
+End Class
