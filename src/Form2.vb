@@ -78,13 +78,13 @@ Public Class Form2
         Dim fast As String = "/F /I /C"
         Dim def As String = "/F "
         Dim fullcheck As String = "/F /R"
-        ' Index 0, and -1 when nothing is chosen, both fall to Case Else and get "/F".
+        ' Index -1, when nothing is chosen, falls to Case Else and gets "/F".
         Select Case mode
-            Case 1
+            Case 0
                 mstr = def
-            Case 2
+            Case 1
                 mstr = fast
-            Case 3
+            Case 2, 3
                 mstr = fullcheck
             Case Else
                 mstr = "/F"

@@ -40,7 +40,7 @@ Public Class Form3
         cmd6 = "@echo off"
         cmd8 = "convert " & ComboBox1.Text & " /FS:NTFS /X>>C:\conlog.txt"
         cmd7 = "echo Windows Powertools 4.0 - Alex Sample " & My.Computer.Clock.LocalTime.ToLongDateString & ">C:\conlog.txt"
-        cmd9 = "ping -t 127.0.0.1"
+        cmd9 = "exit"
         Dim sww As New System.IO.StreamWriter(wri)
         ' Any convert.exe still running is ended before the new conversion starts.
         sww.WriteLine(cmd10)

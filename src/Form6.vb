@@ -1,5 +1,5 @@
 Public Class Form6
-    Public n As Integer = -1, stopmode As Boolean = False, appdata As String = "C:\wptlogdefr.txt", wri2 As String, initlength As Integer = 15000
+    Public n As Integer = -1, stopmode As Boolean = False, appdata As String = "C:\defragwptlog2.txt", wri2 As String, initlength As Integer = 15000
 
     Public Sub loadstate()
         'Load your data here
@@ -55,7 +55,7 @@ Public Class Form6
                 If System.IO.File.Exists(appdata) Then
                     ' A value outside the bar's 0 to 100 range throws, and the catch skips that
                     ' update.
-                    Invoke(Sub() ProgressBar1.Value = Form1.readlength(appdata) / initlength)
+                    Invoke(Sub() ProgressBar1.Value = Form1.readlength(appdata) * 100 / initlength)
                 End If
             Catch ex As Exception
 
@@ -73,7 +73,7 @@ Public Class Form6
         Button3.Enabled = False
         Process2.Refresh()
         Button1.Text = "Defragment"
-        If stopmode = True Then
+        If stopmode = False Then
             MsgBox("Defragmentation Done!.Check the log for details or any errors that may have occured", vbOKOnly + MsgBoxStyle.Information, "Task Completed")
             ProgressBar1.Value = 100
         Else
@@ -211,7 +211,7 @@ Public Class Form6
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Form.CheckForIllegalCrossThreadCalls = False
-        stopmode = False
+        stopmode = True
         BackgroundWorker2.RunWorkerAsync()
     End Sub
 End Class

@@ -23,6 +23,18 @@ Public Class DiskCheckTests
     End Sub
 
     <Fact>
+    Public Sub CheckForErrorsPassesEachModesOptionsToChkdsk()
+        Dim tool = Open(Of wpt.Form2)("DiskCheck")
+        tool.TextBox1.Text = "C:"
+        Dim options = {"/F ", "/F /I /C", "/F /R", "/F /R"}
+        For mode = 0 To 3
+            tool.ComboBox1.SelectedIndex = mode
+            RunTool(tool.Button1)
+            Assert.Contains("chkdsk C: " & options(mode) & " /X>>C:\wpterrlog.txt", File.ReadAllLines(tool.wri))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CheckForErrorsRefusesAPathWithAShellCharacter()
         Dim tool = Open(Of wpt.Form2)("DiskCheck")
         File.Delete(tool.wri)

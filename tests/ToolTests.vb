@@ -30,6 +30,29 @@ Public Class ToolTests
     End Sub
 
     <Fact>
+    Public Sub EachToolKeepsItsSettingsWhenOpenedAgain()
+        Dim check = Open(Of wpt.Form2)("DiskCheck")
+        check.ComboBox1.SelectedIndex = 2
+        check.TextBox1.Text = "D:"
+        check.FolderBrowserDialog1.RootFolder = Environment.SpecialFolder.Personal
+        check.FolderBrowserDialog1.SelectedPath = "/tmp"
+        Dim conv = Open(Of wpt.Form3)("Convert to NTFS")
+        conv.ComboBox1.SelectedIndex = 3
+        Dim defr = Open(Of wpt.Form6)("Defragment Drives")
+        defr.ComboBox1.SelectedIndex = 4
+        For Each tool As Form In {check, conv, defr}
+            tool.Close()
+        Next
+        check = Open(Of wpt.Form2)("DiskCheck")
+        Assert.Equal(2, check.ComboBox1.SelectedIndex)
+        Assert.Equal("D:", check.TextBox1.Text)
+        Assert.Equal(Environment.SpecialFolder.Personal, check.FolderBrowserDialog1.RootFolder)
+        Assert.Equal("/tmp", check.FolderBrowserDialog1.SelectedPath)
+        Assert.Equal(3, Open(Of wpt.Form3)("Convert to NTFS").ComboBox1.SelectedIndex)
+        Assert.Equal(4, Open(Of wpt.Form6)("Defragment Drives").ComboBox1.SelectedIndex)
+    End Sub
+
+    <Fact>
     Public Sub ViewLogOpensEachToolsLogInNotepad()
         Dim recorder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "recorder")).FullName
         Dim asked = Path.Combine(recorder, "asked")
