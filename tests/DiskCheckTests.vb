@@ -35,6 +35,22 @@ Public Class DiskCheckTests
     End Sub
 
     <Fact>
+    Public Sub BrowsePutsTheChosenFolderInThePathBoxOnlyOnOK()
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "browsed")).FullName
+        Dim tool = Open(Of wpt.Form2)("DiskCheck")
+        tool.TextBox1.Text = "C:"
+        tool.FolderBrowserDialog1.RootFolder = Environment.SpecialFolder.MyComputer
+        tool.FolderBrowserDialog1.SelectedPath = folder
+        Answer = "Cancel"
+        tool.Button4.PerformClick()
+        Assert.Equal("C:", tool.TextBox1.Text)
+        Answer = "OK"
+        tool.Button4.PerformClick()
+        Assert.Equal(folder, tool.TextBox1.Text)
+        Assert.Equal({"Browse For Folder", "Browse For Folder"}, Boxes)
+    End Sub
+
+    <Fact>
     Public Sub CheckForErrorsRefusesAPathWithAShellCharacter()
         Dim tool = Open(Of wpt.Form2)("DiskCheck")
         File.Delete(tool.wri)

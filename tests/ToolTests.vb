@@ -8,6 +8,17 @@ Public Class ToolTests
 
     <Fact>
     Public Sub StopEndsALongRunWithTheBarAtZeroAndNoMessage()
+        Dim seeded = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "seeded")).FullName
+        For n = 1 To 5000
+            File.WriteAllText(Path.Combine(seeded, n & ".tmp"), "")
+        Next
+        Dim cache = Open(Of wpt.Form1)("Cache2Trash")
+        StopRun(cache.Button1, cache.Button3, cache.ProgressBar1, "C:\ccache.txt", "Deleted file - " & seeded)
+        Dim left = Directory.GetFiles(seeded).Length
+        Threading.Thread.Sleep(1000)
+        Assert.InRange(left, 1, 4999)
+        Assert.Equal(left, Directory.GetFiles(seeded).Length)
+        Directory.Delete(seeded, True)
         Dim check = Open(Of wpt.Form2)("DiskCheck")
         check.TextBox1.Text = "C:"
         StopRun(check.Button1, check.Button3, check.ProgressBar1, "C:\wpterrlog.txt", "Stage 1")

@@ -7,7 +7,7 @@ Imports Xunit
 
 ''' <summary>
 ''' Drives the program as a user does: the main window opens a tool window, the message loop is
-''' pumped, and each message box is read into Boxes and answered with Answer.
+''' pumped, and each message box or dialog is read into Boxes and answered with Answer.
 ''' </summary>
 Public MustInherit Class UiTest
     Implements IDisposable
@@ -43,8 +43,9 @@ Public MustInherit Class UiTest
     End Sub
 
     Private Sub BoxTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles BoxTimer.Tick
-        For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-            Boxes.Add(box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+        For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Modal).ToList()
+            Dim text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Boxes.Add(box.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(box))))
             box.Controls.OfType(Of Button)().First(Function(b) b.Text = Answer).PerformClick()
         Next
     End Sub
