@@ -156,7 +156,8 @@ Public Class Form2
     Private Sub BackgroundWorker2_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
 
-        Process1.Kill()
+        ' /T ends the chkdsk that the batch started along with the batch.
+        System.Diagnostics.Process.Start("taskkill", "/F /T /PID " & Process1.Id).WaitForExit()
 
     End Sub
 

@@ -135,6 +135,7 @@ Public Class Form3
 
     Private Sub BackgroundWorker2_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
-        Process1.Kill()
+        ' /T ends the convert that the batch started along with the batch.
+        Process.Start("taskkill", "/F /T /PID " & Process1.Id).WaitForExit()
     End Sub
 End Class

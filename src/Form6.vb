@@ -85,9 +85,9 @@ Public Class Form6
     Private Sub BackgroundWorker2_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Form.CheckForIllegalCrossThreadCalls = False
         Try
-            ' Kill throws when the process was never started or has already exited; the catch
-            ' ignores both.
-            Process2.Kill()
+            ' /T ends the defrag that the batch started along with the batch. Id throws when the
+            ' process was never started, and the catch ignores that.
+            Process.Start("taskkill", "/F /T /PID " & Process2.Id).WaitForExit()
         Catch ex As Exception
 
         End Try

@@ -38,6 +38,9 @@ Public Class ToolTests
         [stop].PerformClick()
         Pump(Function() start.Enabled)
         Assert.Equal(0, bar.Value)
+        Dim written = File.ReadAllText(log)
+        Threading.Thread.Sleep(1000)
+        Assert.Equal(written, File.ReadAllText(log))
     End Sub
 
     <Fact>
