@@ -151,9 +151,9 @@ Public Class Form6
 
         Process1.Refresh()
 
-        Dim filereader As String() = System.IO.File.ReadAllLines("C:\defragwptlog1.txt")
-
         Try
+            Dim filereader As String() = System.IO.File.ReadAllLines("C:\defragwptlog1.txt")
+
             Dim result As MsgBoxResult = MsgBox(filereader(3) & filereader(4) & filereader(5) & " . Do you want to continue with defragmentation?", MsgBoxStyle.OkCancel)
 
             If result = MsgBoxResult.Ok Then
@@ -191,7 +191,10 @@ Public Class Form6
                 Button3.Enabled = False
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")
+            Me.UseWaitCursor = False
+            Button1.Enabled = True
+            Button1.Text = "Defragment"
         End Try
 
         Process1.Refresh()

@@ -36,4 +36,25 @@ Public Class DefragTests
         Assert.False(tool.Button3.Enabled)
         Assert.False(tool.BackgroundWorker1.IsBusy)
     End Sub
+
+    <Fact>
+    Public Sub DefragmentShowsAFailedAnalysisAndLeavesTheWindowIdle()
+        Dim tool = Open(Of wpt.Form6)("Defragment Drives")
+        tool.ComboBox1.Text = "C"
+        tool.Button1.PerformClick()
+        Assert.Equal(1, File.ReadAllLines("C:\defragwptlog1.txt").Length)
+        File.Delete("C:\defragwptlog1.txt")
+        Directory.CreateDirectory("C:\defragwptlog1.txt")
+        Try
+            tool.ComboBox1.Text = "C:"
+            tool.Button1.PerformClick()
+        Finally
+            Directory.Delete("C:\defragwptlog1.txt")
+        End Try
+        Assert.Equal(2, Boxes.Count)
+        Assert.All(Boxes, Sub(b) Assert.StartsWith("Error Occured: ", b))
+        Assert.Equal("Defragment", tool.Button1.Text)
+        Assert.True(tool.Button1.Enabled)
+        Assert.False(tool.UseWaitCursor)
+    End Sub
 End Class
