@@ -51,8 +51,8 @@ Public Class Form2
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Control.CheckForIllegalCrossThreadCalls = False
 
-        ' The path goes into the batch line unquoted, so characters that cmd treats specially are
-        ' refused.
+        ' The path goes into the batch line in quotes; a quote, and characters that cmd treats
+        ' specially, are refused.
         If TextBox1.Text.IndexOfAny("&|<>^%""".ToCharArray()) >= 0 Then
             MsgBox("The path contains characters that are not allowed.", MsgBoxStyle.Critical, "Error Occured")
             Exit Sub
@@ -95,7 +95,7 @@ Public Class Form2
         Dim killtask As String = "TASKKILL /F /IM chkdsk.exe"
 
         Dim exp As String = "@echo off"
-        Dim run As String = "chkdsk " & TextBox1.Text & " " & mstr & " /X" & ">>C:\wpterrlog.txt"
+        Dim run As String = "chkdsk """ & TextBox1.Text & """ " & mstr & " /X" & ">>C:\wpterrlog.txt"
         Dim echo As String = ""
         Dim ext As String = "exit"
         Dim w As New StreamWriter(wri, False)

@@ -30,7 +30,7 @@ Public Class DiskCheckTests
         For mode = 0 To 3
             tool.ComboBox1.SelectedIndex = mode
             RunTool(tool.Button1)
-            Assert.Contains("chkdsk C: " & options(mode) & " /X>>C:\wpterrlog.txt", File.ReadAllLines(tool.wri))
+            Assert.Contains("chkdsk ""C:"" " & options(mode) & " /X>>C:\wpterrlog.txt", File.ReadAllLines(tool.wri))
         Next
     End Sub
 
