@@ -76,9 +76,9 @@ Public Class Form1
         Process1.StartInfo.Arguments = "/c """ & wri & """"
         Process1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Process1.Start()
-        Button1.Text = "Please Wait ..."
-        Button1.Enabled = False
-        Button3.Enabled = True
+        Invoke(Sub() Button1.Text = "Please Wait ...")
+        Invoke(Sub() Button1.Enabled = False)
+        Invoke(Sub() Button3.Enabled = True)
         While Process1.HasExited = False
 
             Try
@@ -100,7 +100,9 @@ Public Class Form1
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Button1.Text = "Clear Cache"
         Button1.Enabled = True
-        If stopmode = False Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Error Occured")
+        ElseIf stopmode = False Then
             MsgBox("Success!Cleared Cache.", MsgBoxStyle.Information, "Task Completed")
             ProgressBar1.Value = 100
         Else
@@ -117,6 +119,7 @@ Public Class Form1
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         ' Set before the kill so the completion handler reports a stop rather than success.
         stopmode = True
+        Button3.Enabled = False
         BackgroundWorker2.RunWorkerAsync()
     End Sub
 

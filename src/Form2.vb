@@ -11,6 +11,7 @@ Public Class Form2
         ' This must be set before the kill so the completion handler resets the bar instead of
         ' reporting success.
         stopmode = True
+        Button3.Enabled = False
         BackgroundWorker2.RunWorkerAsync()
 
     End Sub
@@ -168,7 +169,9 @@ Public Class Form2
         Button1.Enabled = True
         Button3.Enabled = False
 
-        If stopmode = False Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Error Occured")
+        ElseIf stopmode = False Then
             MsgBox("Errors Checked.Check log for more info", MsgBoxStyle.Information, "Task Completed")
             ProgressBar1.Value = 100
         Else

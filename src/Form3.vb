@@ -95,6 +95,7 @@ Public Class Form3
         ' This is set before the kill starts, so the completed handler treats the exit as a stop
         ' and skips the success message.
         stopmode = True
+        Button3.Enabled = False
         BackgroundWorker2.RunWorkerAsync()
 
     End Sub
@@ -107,7 +108,9 @@ Public Class Form3
         Button1.Enabled = True
         Process1.Refresh()
         Button3.Enabled = False
-        If Not stopmode Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Error Occured")
+        ElseIf Not stopmode Then
             MsgBox("Conversion Done!.Check the log for details or any errors that may have occured", MsgBoxStyle.Information, "Task Completed")
             ProgressBar1.Value = 100
         Else

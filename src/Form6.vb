@@ -73,7 +73,9 @@ Public Class Form6
         Button3.Enabled = False
         Process2.Refresh()
         Button1.Text = "Defragment"
-        If stopmode = False Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Error Occured")
+        ElseIf stopmode = False Then
             MsgBox("Defragmentation Done!.Check the log for details or any errors that may have occured", vbOKOnly + MsgBoxStyle.Information, "Task Completed")
             ProgressBar1.Value = 100
         Else
@@ -215,6 +217,7 @@ Public Class Form6
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Form.CheckForIllegalCrossThreadCalls = False
         stopmode = True
+        Button3.Enabled = False
         BackgroundWorker2.RunWorkerAsync()
     End Sub
 End Class
