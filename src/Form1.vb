@@ -1,5 +1,4 @@
 Imports System
-Imports System.IO.Path
 Imports System.IO
 ''' <summary>
 ''' Main window that writes a batch script into the temp folder, runs it hidden, and shows progress

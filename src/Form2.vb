@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Runtime.InteropServices
 
 Public Class Form2
     Public mode As Integer = 0
@@ -105,14 +104,14 @@ Public Class Form2
         w.WriteLine(exp)
         ' The single ">" truncates the log, so each run starts a fresh file. The chkdsk line that
         ' follows appends to it with ">>".
-        Dim datestr = ("echo Windows Powertools 4.0 by John Sample" & " - " & "(" & My.Computer.Clock.LocalTime.Date.ToString & ")" & ">C:\wpterrlog.txt")
+        Dim datestr = "echo Windows Powertools 4.0 by John Sample" & " - " & "(" & My.Computer.Clock.LocalTime.Date.ToString & ")" & ">C:\wpterrlog.txt"
         w.WriteLine(datestr)
         w.WriteLine(echo)
         w.WriteLine(run)
         w.WriteLine(ext)
         w.Close()
 
-        Button1.Text = ("Checking ...")
+        Button1.Text = "Checking ..."
         Button1.Enabled = False
         Button3.Enabled = True
 
@@ -165,7 +164,7 @@ Public Class Form2
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Control.CheckForIllegalCrossThreadCalls = False
 
-        Button1.Text = ("Check Disk for Errors")
+        Button1.Text = "Check Disk for Errors"
         Button1.Enabled = True
         Button3.Enabled = False
 

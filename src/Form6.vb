@@ -209,8 +209,7 @@ Public Class Form6
         Try
             Process.Start("notepad", """C:\defragwptlog2.txt""")
         Catch exp As Exception
-            Dim i As Exception = exp
-            MsgBox(i.Message, MsgBoxStyle.Critical, "Error Occured")
+            MsgBox(exp.Message, MsgBoxStyle.Critical, "Error Occured")
         End Try
     End Sub
 
