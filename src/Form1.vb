@@ -55,7 +55,7 @@ Public Class Form1
         Dim seven As String = "exit>>" & appdata
         Dim writer As New StreamWriter(wri)
         writer.WriteLine(first)
-        second = "echo Windows Powertools 4.0 by Jane Doe - (" & My.Computer.Clock.LocalTime.Date.ToString & ")>C:\ccache.txt"
+        second = "echo Windows Powertools 4.0 by Jane Doe - (" & My.Computer.Clock.LocalTime.Date.ToString & ")>" & appdata
         writer.WriteLine(second)
         writer.WriteLine(third)
         writer.WriteLine(fourth)
@@ -127,7 +127,7 @@ Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Try
-            System.Diagnostics.Process.Start("notepad", """C:\ccache.txt""")
+            System.Diagnostics.Process.Start("notepad", """" & appdata & """")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")

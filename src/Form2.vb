@@ -95,7 +95,7 @@ Public Class Form2
         Dim killtask As String = "TASKKILL /F /IM chkdsk.exe"
 
         Dim exp As String = "@echo off"
-        Dim run As String = "chkdsk """ & TextBox1.Text & """ " & mstr & " /X" & ">>C:\wpterrlog.txt"
+        Dim run As String = "chkdsk """ & TextBox1.Text & """ " & mstr & " /X>>" & appdata
         Dim echo As String = ""
         Dim ext As String = "exit"
         Dim w As New StreamWriter(wri, False)
@@ -104,7 +104,7 @@ Public Class Form2
         w.WriteLine(exp)
         ' The single ">" truncates the log, so each run starts a fresh file. The chkdsk line that
         ' follows appends to it with ">>".
-        Dim datestr = "echo Windows Powertools 4.0 by John Sample" & " - " & "(" & My.Computer.Clock.LocalTime.Date.ToString & ")" & ">C:\wpterrlog.txt"
+        Dim datestr = "echo Windows Powertools 4.0 by John Sample" & " - " & "(" & My.Computer.Clock.LocalTime.Date.ToString & ")>" & appdata
         w.WriteLine(datestr)
         w.WriteLine(echo)
         w.WriteLine(run)
@@ -135,12 +135,12 @@ Public Class Form2
         Process1.StartInfo.Arguments = "/c """ & wri & """"
         Process1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Process1.Start()
-        Dim info As New IO.FileInfo("C:\wpterrlog.txt")
+        Dim info As New IO.FileInfo(appdata)
 
         ' This polls until the batch process ends, and the worker only completes after that.
         Do While Process1.HasExited = False
             Try
-                If System.IO.File.Exists("C:\wpterrlog.txt") = True Then
+                If System.IO.File.Exists(appdata) = True Then
                     info.Refresh()
                     ' Progress is the log size scaled against 12296 bytes, so a 6148-byte log
                     ' shows 50. A longer log gives more than 100, which the bar rejects, and the

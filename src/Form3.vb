@@ -38,8 +38,8 @@ Public Class Form3
         'Converts to NTFS using CONVERT utility and appends result to a log file
         cmd10 = "TASKKILL /F /IM convert.exe"
         cmd6 = "@echo off"
-        cmd8 = "convert " & ComboBox1.Text & " /FS:NTFS /X>>C:\conlog.txt"
-        cmd7 = "echo Windows Powertools 4.0 - Alex Sample " & My.Computer.Clock.LocalTime.ToLongDateString & ">C:\conlog.txt"
+        cmd8 = "convert " & ComboBox1.Text & " /FS:NTFS /X>>" & appdata
+        cmd7 = "echo Windows Powertools 4.0 - Alex Sample " & My.Computer.Clock.LocalTime.ToLongDateString & ">" & appdata
         cmd9 = "exit"
         Dim sww As New System.IO.StreamWriter(wri)
         ' Any convert.exe still running is ended before the new conversion starts.
@@ -64,7 +64,7 @@ Public Class Form3
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Control.CheckForIllegalCrossThreadCalls = False
         Try
-            Process.Start("notepad", """C:\conlog.txt""")
+            Process.Start("notepad", """" & appdata & """")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")
         End Try

@@ -164,9 +164,9 @@ Public Class Form6
                 Dim comm6 As String, comm7 As String, comm8 As String, comm9 As String
 
                 comm6 = "@echo off"
-                comm7 = "defrag " & safedrive() & " -f>>C:\defragwptlog2.txt"
+                comm7 = "defrag " & safedrive() & " -f>>" & appdata
                 comm9 = "exit"
-                comm8 = "echo Windows Powertools 4.0 - Sam Taylor>C:\defragwptlog2.txt"
+                comm8 = "echo Windows Powertools 4.0 - Sam Taylor>" & appdata
 
                 Dim objWriter2 As New System.IO.StreamWriter(wri2)
 
@@ -207,7 +207,7 @@ Public Class Form6
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Form.CheckForIllegalCrossThreadCalls = False
         Try
-            Process.Start("notepad", """C:\defragwptlog2.txt""")
+            Process.Start("notepad", """" & appdata & """")
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Critical, "Error Occured")
         End Try
