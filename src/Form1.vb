@@ -12,14 +12,14 @@ Public Class Form1
     ''' log, so a run as long as the last one reaches 100.
     ''' </summary>
     Public initlength As Double = 15000
-    Public appdata As String = "C:\ccache.txt"
+    Public logfile As String = "C:\ccache.txt"
     Public stopmode As Boolean = False
-    Public wri As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\bat.bat"
+    Public batchfile As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\bat.bat"
 
     Sub Form1_Load1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Try
-            initlength = readlength(appdata)
+            initlength = readlength(logfile)
         Catch ex As Exception
 
         End Try
@@ -37,25 +37,25 @@ Public Class Form1
         End If
         'Creating a batch file in %temp%
         Try
-            File.Delete(wri)
+            File.Delete(batchfile)
         Catch ex As Exception
 
         End Try
 
         ' Only this line and the header line use ">" and so start the log afresh. Every later line
         ' appends with ">>".
-        Dim first As String = "@echo off>" & appdata
+        Dim first As String = "@echo off>" & logfile
         Dim second As String
-        Dim third As String = "%HOMEDRIVE%>>" & appdata
-        Dim fourth As String = "CD %HOMEDRIVE%\>>" & appdata
-        Dim fifth As String = "cd /d """ & My.Computer.FileSystem.SpecialDirectories.Temp & """>>" & appdata
+        Dim third As String = "%HOMEDRIVE%>>" & logfile
+        Dim fourth As String = "CD %HOMEDRIVE%\>>" & logfile
+        Dim fifth As String = "cd /d """ & My.Computer.FileSystem.SpecialDirectories.Temp & """>>" & logfile
         ' /Q skips prompts, /F removes read-only files and /S recurses. Each deletion adds to the
         ' log, which is what the progress estimate measures.
-        Dim sixth As String = "del *.* /Q /F /S>>" & appdata
-        Dim seven As String = "exit>>" & appdata
-        Dim writer As New StreamWriter(wri)
+        Dim sixth As String = "del *.* /Q /F /S>>" & logfile
+        Dim seven As String = "exit>>" & logfile
+        Dim writer As New StreamWriter(batchfile)
         writer.WriteLine(first)
-        second = "echo Windows Powertools 4.0 by Jane Doe - (" & My.Computer.Clock.LocalTime.Date.ToString & ")>" & appdata
+        second = "echo Windows Powertools 4.0 by Jane Doe - (" & My.Computer.Clock.LocalTime.Date.ToString & ")>" & logfile
         writer.WriteLine(second)
         writer.WriteLine(third)
         writer.WriteLine(fourth)
@@ -72,7 +72,7 @@ Public Class Form1
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Process1.StartInfo.FileName = "cmd"
-        Process1.StartInfo.Arguments = "/c """ & wri & """"
+        Process1.StartInfo.Arguments = "/c """ & batchfile & """"
         Process1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Process1.Start()
         Invoke(Sub() Button1.Text = "Please Wait ...")
@@ -81,11 +81,11 @@ Public Class Form1
         While Process1.HasExited = False
 
             Try
-                If File.Exists(appdata) Then
+                If File.Exists(logfile) Then
                     ' For example, a 7500-byte log against 15000 gives 50. A log longer than the
                     ' last one gives over 100, which the bar rejects, so the catch leaves it
                     ' unchanged.
-                    Invoke(Sub() ProgressBar1.Value = Int(readlength(appdata) / initlength * 100))
+                    Invoke(Sub() ProgressBar1.Value = Int(readlength(logfile) / initlength * 100))
                 End If
             Catch ex As Exception
 
@@ -127,7 +127,7 @@ Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Try
-            System.Diagnostics.Process.Start("notepad", """" & appdata & """")
+            System.Diagnostics.Process.Start("notepad", """" & logfile & """")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")

@@ -45,8 +45,8 @@ Public Class Form2
 
     End Sub
 
-    Public appdata As String = "C:\wpterrlog.txt"
-    Public wri As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "err.bat"
+    Public logfile As String = "C:\wpterrlog.txt"
+    Public batchfile As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "err.bat"
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Control.CheckForIllegalCrossThreadCalls = False
@@ -61,8 +61,8 @@ Public Class Form2
         'FOr safety(since they are in the c drive just to be safe
         Try
             ' Failures are ignored, and the batch file is rewritten below either way.
-            System.IO.File.Delete(wri)
-            System.IO.File.Delete(appdata)
+            System.IO.File.Delete(batchfile)
+            System.IO.File.Delete(logfile)
         Catch ex As Exception
         End Try
 
@@ -95,16 +95,16 @@ Public Class Form2
         Dim killtask As String = "TASKKILL /F /IM chkdsk.exe"
 
         Dim exp As String = "@echo off"
-        Dim run As String = "chkdsk """ & TextBox1.Text & """ " & mstr & " /X>>" & appdata
+        Dim run As String = "chkdsk """ & TextBox1.Text & """ " & mstr & " /X>>" & logfile
         Dim echo As String = ""
         Dim ext As String = "exit"
-        Dim w As New StreamWriter(wri, False)
+        Dim w As New StreamWriter(batchfile, False)
         ' This ends any chkdsk.exe already running before the new check starts.
         w.WriteLine(killtask)
         w.WriteLine(exp)
         ' The single ">" truncates the log, so each run starts a fresh file. The chkdsk line that
         ' follows appends to it with ">>".
-        Dim datestr = "echo Windows Powertools 4.0 by John Sample" & " - " & "(" & My.Computer.Clock.LocalTime.Date.ToString & ")>" & appdata
+        Dim datestr = "echo Windows Powertools 4.0 by John Sample" & " - " & "(" & My.Computer.Clock.LocalTime.Date.ToString & ")>" & logfile
         w.WriteLine(datestr)
         w.WriteLine(echo)
         w.WriteLine(run)
@@ -122,7 +122,7 @@ Public Class Form2
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Control.CheckForIllegalCrossThreadCalls = False
         Try
-            System.Diagnostics.Process.Start("notepad", """" & appdata & """")
+            System.Diagnostics.Process.Start("notepad", """" & logfile & """")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")
         End Try
@@ -132,15 +132,15 @@ Public Class Form2
         Control.CheckForIllegalCrossThreadCalls = False
 
         Process1.StartInfo.FileName = "cmd"
-        Process1.StartInfo.Arguments = "/c """ & wri & """"
+        Process1.StartInfo.Arguments = "/c """ & batchfile & """"
         Process1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Process1.Start()
-        Dim info As New IO.FileInfo(appdata)
+        Dim info As New IO.FileInfo(logfile)
 
         ' This polls until the batch process ends, and the worker only completes after that.
         Do While Process1.HasExited = False
             Try
-                If System.IO.File.Exists(appdata) = True Then
+                If System.IO.File.Exists(logfile) = True Then
                     info.Refresh()
                     ' Progress is the log size scaled against 12296 bytes, so a 6148-byte log
                     ' shows 50. A longer log gives more than 100, which the bar rejects, and the

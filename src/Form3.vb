@@ -1,7 +1,7 @@
 Public Class Form3
-    Public wri As String
+    Public batchfile As String
     Public stopmode As Boolean = False
-    Public appdata As String = "C:\conlog.txt"
+    Public logfile As String = "C:\conlog.txt"
     Public initlength As Integer = 15000
 
     Sub loadset()
@@ -29,19 +29,19 @@ Public Class Form3
         End If
         ProgressBar1.Value = 0
         Control.CheckForIllegalCrossThreadCalls = False
-        wri = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "conntfs.bat"
+        batchfile = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & "conntfs.bat"
         Try
-            System.IO.File.Delete(wri)
-            System.IO.File.Delete(appdata)
+            System.IO.File.Delete(batchfile)
+            System.IO.File.Delete(logfile)
         Catch ex As Exception
         End Try
         'Converts to NTFS using CONVERT utility and appends result to a log file
         cmd10 = "TASKKILL /F /IM convert.exe"
         cmd6 = "@echo off"
-        cmd8 = "convert " & ComboBox1.Text & " /FS:NTFS /X>>" & appdata
-        cmd7 = "echo Windows Powertools 4.0 - Alex Sample " & My.Computer.Clock.LocalTime.ToLongDateString & ">" & appdata
+        cmd8 = "convert " & ComboBox1.Text & " /FS:NTFS /X>>" & logfile
+        cmd7 = "echo Windows Powertools 4.0 - Alex Sample " & My.Computer.Clock.LocalTime.ToLongDateString & ">" & logfile
         cmd9 = "exit"
-        Dim sww As New System.IO.StreamWriter(wri)
+        Dim sww As New System.IO.StreamWriter(batchfile)
         ' Any convert.exe still running is ended before the new conversion starts.
         sww.WriteLine(cmd10)
         sww.WriteLine(cmd6)
@@ -64,7 +64,7 @@ Public Class Form3
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Control.CheckForIllegalCrossThreadCalls = False
         Try
-            Process.Start("notepad", """" & appdata & """")
+            Process.Start("notepad", """" & logfile & """")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Occured")
         End Try
@@ -75,15 +75,15 @@ Public Class Form3
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
         Process1.StartInfo.FileName = "cmd"
-        Process1.StartInfo.Arguments = "/c """ & wri & """"
+        Process1.StartInfo.Arguments = "/c """ & batchfile & """"
         Process1.Start()
         Do Until Process1.HasExited
             Try
-                If System.IO.File.Exists(appdata) Then
+                If System.IO.File.Exists(logfile) Then
                     ' Progress is the log's readlength value as a percentage of initlength, so
                     ' 7500 against 15000 shows 50. A result above 100 is out of the bar's range
                     ' and throws, and the catch keeps the last value.
-                    Invoke(Sub() ProgressBar1.Value = Int(Form1.readlength(appdata) * 100 / initlength))
+                    Invoke(Sub() ProgressBar1.Value = Int(Form1.readlength(logfile) * 100 / initlength))
                 End If
             Catch ex As Exception
             End Try
@@ -130,7 +130,7 @@ Public Class Form3
         Try
             ' This scales progress to the length of the log from the previous run. If reading
             ' fails, the 15000 default stays.
-            initlength = Form1.readlength(appdata)
+            initlength = Form1.readlength(logfile)
         Catch ex As Exception
 
         End Try

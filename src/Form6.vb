@@ -1,5 +1,5 @@
 Public Class Form6
-    Public n As Integer = -1, stopmode As Boolean = False, appdata As String = "C:\defragwptlog2.txt", wri2 As String, initlength As Integer = 15000
+    Public n As Integer = -1, stopmode As Boolean = False, logfile As String = "C:\defragwptlog2.txt", defragbatch As String, initlength As Integer = 15000
 
     Public Sub loadstate()
         'Load your data here
@@ -36,7 +36,7 @@ Public Class Form6
         Form.CheckForIllegalCrossThreadCalls = False
         Try
             ' If the log cannot be read, initlength keeps its default of 15000.
-            initlength = Form1.readlength(appdata)
+            initlength = Form1.readlength(logfile)
         Catch ex As Exception
 
         End Try
@@ -47,15 +47,15 @@ Public Class Form6
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Form.CheckForIllegalCrossThreadCalls = False
         Process2.StartInfo.FileName = "cmd"
-        Process2.StartInfo.Arguments = "/c """ & wri2 & """"
+        Process2.StartInfo.Arguments = "/c """ & defragbatch & """"
         Process2.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         Process2.Start()
         Do Until Process2.HasExited = True
             Try
-                If System.IO.File.Exists(appdata) Then
+                If System.IO.File.Exists(logfile) Then
                     ' A value outside the bar's 0 to 100 range throws, and the catch skips that
                     ' update.
-                    Invoke(Sub() ProgressBar1.Value = Form1.readlength(appdata) * 100 / initlength)
+                    Invoke(Sub() ProgressBar1.Value = Form1.readlength(logfile) * 100 / initlength)
                 End If
             Catch ex As Exception
 
@@ -103,14 +103,15 @@ Public Class Form6
         ProgressBar1.Value = 0
         Form.CheckForIllegalCrossThreadCalls = False
 
-        Dim c As String
-        c = My.Computer.FileSystem.SpecialDirectories.Temp & "\deflogwpt1.bat"
+        Dim analysisbatch As String
+        analysisbatch = My.Computer.FileSystem.SpecialDirectories.Temp & "\deflogwpt1.bat"
 
         Try
-            ' A failing delete skips the ones after it; on the first click wri2 is still Nothing.
-            System.IO.File.Delete(c)
-            System.IO.File.Delete(appdata)
-            System.IO.File.Delete(wri2)
+            ' A failing delete skips the ones after it; on the first click defragbatch is still
+            ' Nothing.
+            System.IO.File.Delete(analysisbatch)
+            System.IO.File.Delete(logfile)
+            System.IO.File.Delete(defragbatch)
         Catch ex As Exception
 
         End Try
@@ -127,7 +128,7 @@ Public Class Form6
         comm4 = "defrag " & safedrive() & " -a>C:\defragwptlog1.txt"
         comm5 = "exit"
 
-        Dim objWriter As New System.IO.StreamWriter(c)
+        Dim objWriter As New System.IO.StreamWriter(analysisbatch)
 
         objWriter.WriteLine(comm2)
         objWriter.WriteLine(comm)
@@ -137,7 +138,7 @@ Public Class Form6
         objWriter.Close()
 
         Process1.StartInfo.FileName = "cmd"
-        Process1.StartInfo.Arguments = "/c """ & c & """"
+        Process1.StartInfo.Arguments = "/c """ & analysisbatch & """"
         Process1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
 
         Process1.Start()
@@ -159,16 +160,16 @@ Public Class Form6
             Dim result As MsgBoxResult = MsgBox(filereader(3) & filereader(4) & filereader(5) & " . Do you want to continue with defragmentation?", MsgBoxStyle.OkCancel)
 
             If result = MsgBoxResult.Ok Then
-                wri2 = My.Computer.FileSystem.SpecialDirectories.Temp & "\deflogwpt2.bat"
+                defragbatch = My.Computer.FileSystem.SpecialDirectories.Temp & "\deflogwpt2.bat"
 
                 Dim comm6 As String, comm7 As String, comm8 As String, comm9 As String
 
                 comm6 = "@echo off"
-                comm7 = "defrag " & safedrive() & " -f>>" & appdata
+                comm7 = "defrag " & safedrive() & " -f>>" & logfile
                 comm9 = "exit"
-                comm8 = "echo Windows Powertools 4.0 - Sam Taylor>" & appdata
+                comm8 = "echo Windows Powertools 4.0 - Sam Taylor>" & logfile
 
-                Dim objWriter2 As New System.IO.StreamWriter(wri2)
+                Dim objWriter2 As New System.IO.StreamWriter(defragbatch)
 
                 objWriter2.WriteLine(comm6)
                 ' The echo line must come before the defrag line, because its ">" creates or
@@ -207,7 +208,7 @@ Public Class Form6
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Form.CheckForIllegalCrossThreadCalls = False
         Try
-            Process.Start("notepad", """" & appdata & """")
+            Process.Start("notepad", """" & logfile & """")
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Critical, "Error Occured")
         End Try

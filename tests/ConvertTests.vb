@@ -13,7 +13,7 @@ Public Class ConvertTests
         Assert.StartsWith("Windows Powertools 4.0 - Alex Sample ", log)
         Assert.Contains("Space required for conversion:", log)
         Assert.Contains("Conversion complete", log)
-        Assert.Equal("exit", File.ReadAllLines(tool.wri).Last())
+        Assert.Equal("exit", File.ReadAllLines(tool.batchfile).Last())
         Assert.Equal({"Task Completed: Conversion Done!.Check the log for details or any errors that may have occured"}, Boxes)
         Assert.Equal(100, tool.ProgressBar1.Value)
     End Sub

@@ -30,7 +30,7 @@ Public Class DiskCheckTests
         For mode = 0 To 3
             tool.ComboBox1.SelectedIndex = mode
             RunTool(tool.Button1)
-            Assert.Contains("chkdsk ""C:"" " & options(mode) & " /X>>C:\wpterrlog.txt", File.ReadAllLines(tool.wri))
+            Assert.Contains("chkdsk ""C:"" " & options(mode) & " /X>>C:\wpterrlog.txt", File.ReadAllLines(tool.batchfile))
         Next
     End Sub
 
@@ -53,10 +53,10 @@ Public Class DiskCheckTests
     <Fact>
     Public Sub CheckForErrorsRefusesAPathWithAShellCharacter()
         Dim tool = Open(Of wpt.Form2)("DiskCheck")
-        File.Delete(tool.wri)
+        File.Delete(tool.batchfile)
         tool.TextBox1.Text = "C: & del *.*"
         tool.Button1.PerformClick()
         Assert.Equal({"Error Occured: The path contains characters that are not allowed."}, Boxes)
-        Assert.False(File.Exists(tool.wri))
+        Assert.False(File.Exists(tool.batchfile))
     End Sub
 End Class
