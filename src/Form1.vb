@@ -16,7 +16,7 @@ Public Class Form1
     Public stopmode As Boolean = False
     Public batchfile As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\bat.bat"
 
-    Sub Form1_Load1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Try
             initlength = readlength(logfile)

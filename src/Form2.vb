@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class Form2
     Public mode As Integer = 0
-    Public mstr As String
+    Public switches As String
     Public stopmode As Boolean = False
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -81,27 +81,27 @@ Public Class Form2
         ' Index -1, when nothing is chosen, falls to Case Else and gets "/F".
         Select Case mode
             Case 0
-                mstr = def
+                switches = def
             Case 1
-                mstr = fast
+                switches = fast
             Case 2, 3
-                mstr = fullcheck
+                switches = fullcheck
             Case Else
-                mstr = "/F"
+                switches = "/F"
 
         End Select
 
 
         Dim killtask As String = "TASKKILL /F /IM chkdsk.exe"
 
-        Dim exp As String = "@echo off"
-        Dim run As String = "chkdsk """ & TextBox1.Text & """ " & mstr & " /X>>" & logfile
+        Dim echooff As String = "@echo off"
+        Dim run As String = "chkdsk """ & TextBox1.Text & """ " & switches & " /X>>" & logfile
         Dim echo As String = ""
         Dim ext As String = "exit"
         Dim w As New StreamWriter(batchfile, False)
         ' This ends any chkdsk.exe already running before the new check starts.
         w.WriteLine(killtask)
-        w.WriteLine(exp)
+        w.WriteLine(echooff)
         ' The single ">" truncates the log, so each run starts a fresh file. The chkdsk line that
         ' follows appends to it with ">>".
         Dim datestr = "echo Windows Powertools 4.0 by John Sample" & " - " & "(" & My.Computer.Clock.LocalTime.Date.ToString & ")>" & logfile

@@ -21,7 +21,7 @@ Public Class Form3
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim cmd6, cmd7, cmd8, cmd9, cmd10 As String
+        Dim cmd1, cmd2, cmd3, cmd4, cmd5 As String
         'Only a plain drive letter may be written into the batch file
         If Not System.Text.RegularExpressions.Regex.IsMatch(ComboBox1.Text, "^[A-Za-z]:\\?$") Then
             MsgBox("Please choose a valid drive", MsgBoxStyle.Exclamation, "Invalid Drive")
@@ -36,21 +36,21 @@ Public Class Form3
         Catch ex As Exception
         End Try
         'Converts to NTFS using CONVERT utility and appends result to a log file
-        cmd10 = "TASKKILL /F /IM convert.exe"
-        cmd6 = "@echo off"
-        cmd8 = "convert " & ComboBox1.Text & " /FS:NTFS /X>>" & logfile
-        cmd7 = "echo Windows Powertools 4.0 - Alex Sample " & My.Computer.Clock.LocalTime.ToLongDateString & ">" & logfile
-        cmd9 = "exit"
-        Dim sww As New System.IO.StreamWriter(batchfile)
+        cmd1 = "TASKKILL /F /IM convert.exe"
+        cmd2 = "@echo off"
+        cmd4 = "convert " & ComboBox1.Text & " /FS:NTFS /X>>" & logfile
+        cmd3 = "echo Windows Powertools 4.0 - Alex Sample " & My.Computer.Clock.LocalTime.ToLongDateString & ">" & logfile
+        cmd5 = "exit"
+        Dim writer As New System.IO.StreamWriter(batchfile)
         ' Any convert.exe still running is ended before the new conversion starts.
-        sww.WriteLine(cmd10)
-        sww.WriteLine(cmd6)
+        writer.WriteLine(cmd1)
+        writer.WriteLine(cmd2)
         ' This line must come first because > truncates the log, and the convert line then appends
         ' to it with >>.
-        sww.WriteLine(cmd7)
-        sww.WriteLine(cmd8)
-        sww.WriteLine(cmd9)
-        sww.Close()
+        writer.WriteLine(cmd3)
+        writer.WriteLine(cmd4)
+        writer.WriteLine(cmd5)
+        writer.Close()
         'Change the busy status and prevent duplicate processes
         Button1.Text = "Converting ..."
         Me.UseWaitCursor = True

@@ -155,9 +155,9 @@ Public Class Form6
         Process1.Refresh()
 
         Try
-            Dim filereader As String() = System.IO.File.ReadAllLines("C:\defragwptlog1.txt")
+            Dim reportlines As String() = System.IO.File.ReadAllLines("C:\defragwptlog1.txt")
 
-            Dim result As MsgBoxResult = MsgBox(filereader(3) & filereader(4) & filereader(5) & " . Do you want to continue with defragmentation?", MsgBoxStyle.OkCancel)
+            Dim result As MsgBoxResult = MsgBox(reportlines(3) & reportlines(4) & reportlines(5) & " . Do you want to continue with defragmentation?", MsgBoxStyle.OkCancel)
 
             If result = MsgBoxResult.Ok Then
                 defragbatch = My.Computer.FileSystem.SpecialDirectories.Temp & "\deflogwpt2.bat"
